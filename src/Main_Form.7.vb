@@ -1,0 +1,83 @@
+Imports System.Data.OleDb
+Imports System.IO
+Imports System.IO.Path
+Imports CrystalDecisions.CrystalReports.Engine
+
+Partial Public Class Main_Form
+    Inherits System.Windows.Forms.Form
+
+#Region "Declaration"
+#End Region
+#Region "Print Button"
+    ''' <summary>
+    ''' Prints the selected record through one of two report layouts, chosen by Methods. Both stop
+    ''' early when there are no records or no record id.
+    ''' </summary>
+    Private Sub Print_Button_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The Access database must sit in the program's startup folder.
+        s = Application.StartupPath & "\Grid_Current_Data.mdb"
+        Dim Row As Integer = Me.BindingSource2.Count
+        If Row = 0 Then
+            ok = MsgBox("File is Empty", MsgBoxStyle.OkOnly, "Grid Current Calculator\Error")
+            Exit Sub
+        End If
+        If Prid.Text = "" Then
+            ok = MsgBox("Empty Record can not be printed", MsgBoxStyle.OkOnly, "Grid Current Calculator\Error")
+            Prid.BackColor = Color.White
+            Prid.Focus()
+            Exit Sub
+        End If
+        Dim crRep As New DETAILED_1()
+        Dim ReportDocument As New DETAILED_2
+        ' Index 0 uses the DETAILED_1 layout, index 1 uses DETAILED_2, and any other index shows
+        ' no report.
+        If Methods.SelectedIndex = 0 Then
+            crRep.DataSourceConnections.Item(0).SetConnection(",", s, False)
+            ' Every report table is pointed at the local database file.
+            For Each crTable In crRep.Database.Tables
+                crTable.Location = s
+            Next
+            Dim S1 As String = ""
+            ' NOL must be at least 1. For example, Prid "A" with NOL 2 builds {igdata.pid}
+            ' ='A1'or{igdata.pid} ='A2'or.
+            For X As Integer = 1 To NOL
+                S1 = S1 + "{igdata.pid} ='" + Prid.Text + Trim(Str(X)) + "'" + "or"
+            Next
+
+            ' Mid drops the trailing "or". With NOL zero the string is empty and the length passed
+            ' is negative.
+            myQuery = Mid(S1, 1, Len(S1) - 2)
+            With Print_Form.CrystalReportViewer1
+                .RefreshReport()
+                .SelectionFormula = myQuery
+                .ReportSource = crRep
+                .RefreshReport()
+            End With
+            Print_Form.Show()
+        End If
+
+
+        If Methods.SelectedIndex = 1 Then
+            ReportDocument.DataSourceConnections.Item(0).SetConnection(",", s, False)
+            For Each crTable In ReportDocument.Database.Tables
+                crTable.Location = s
+            Next
+
+            Dim S1 As String = ""
+            For X As Integer = 1 To NOL
+                S1 = S1 + "{igdata.pid} ='" + Prid.Text + Trim(Str(X)) + "'" + "or"
+            Next
+
+            myQuery = Mid(S1, 1, Len(S1) - 2)
+            With Print_Form.CrystalReportViewer1
+                .RefreshReport()
+                .SelectionFormula = myQuery
+                .ReportSource = ReportDocument
+                .RefreshReport()
+            End With
+            Print_Form.Show()
+        End If
+    End Sub
+#End Region
+
+End Class
