@@ -160,7 +160,7 @@ Partial Public Class Main_Form
             DGV.Rows(i).Cells(9).Value = Iei(i)
         Next i
     End Sub
-    Private Sub RgT_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub RgT_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles RgT.KeyPress
         Dim c As Integer
         ' Backspace and '.' always pass. Any other key passes only if IsNumeric accepts it, so '-'
         ' cannot be typed here.
@@ -175,7 +175,7 @@ Partial Public Class Main_Form
             End If
         End If
     End Sub
-    Private Sub FY_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FY_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles FY.KeyPress
         Dim c As Integer
         If (e.KeyChar = ControlChars.Back) OrElse (e.KeyChar = "."c) Then
             c = 0
@@ -188,7 +188,7 @@ Partial Public Class Main_Form
             End If
         End If
     End Sub
-    Private Sub SR_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub SR_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SR.KeyPress
         Dim c As Integer
         If (e.KeyChar = ControlChars.Back) OrElse (e.KeyChar = "."c) Then
             c = 0
@@ -201,7 +201,7 @@ Partial Public Class Main_Form
             End If
         End If
     End Sub
-    Private Sub LDGV1_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub LDGV1_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles LDGV1.CellEndEdit
         Dim jN, N, k, i, m As Integer
         For jN = 1 To NLines.SelectedIndex + 1
             ' A cell that is DBNull or that check_numeric returns 1 for is reset to 0 before the
@@ -285,7 +285,7 @@ Partial Public Class Main_Form
             Next
         Next
     End Sub
-    Private Sub LDGV2_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub LDGV2_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles LDGV2.CellEndEdit
         Dim k As Integer
         ' NOLPE is set only by LDGV1_CellEndEdit, so until then it is 0 and no rows are checked.
         For k = 1 To NOLPE
@@ -324,7 +324,7 @@ Partial Public Class Main_Form
         Next k
 
     End Sub
-    Private Sub Hlp1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Hlp1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Hlp1.Click, Hlp.Click
         Dim InfoMsg As String
         Dim X As Integer
         Dim m1, m2, m3, m4, m5, m6, m7, m8, m9, m10, m11, m12, m13, m14, m15, m16 As String
@@ -347,7 +347,7 @@ Partial Public Class Main_Form
         InfoMsg = m1 + vbCrLf + m2 + vbCrLf + m3 + vbCrLf + m4 + vbCrLf + m5 + vbCrLf + m6 + vbCrLf + m7 + vbCrLf + m8 + vbCrLf + m9 + vbCrLf + m10 + vbCrLf + m11 + vbCrLf + m12 + vbCrLf + m13 + vbCrLf + m14 + vbCrLf + m15 + vbCrLf + m16 + vbCrLf
         X = MsgBox(InfoMsg, MsgBoxStyle.OkOnly, "Grid Current Calculations" + Chr(92) + "Info")
     End Sub
-    Private Sub Hlp1_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Hlp1_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Hlp1.MouseHover
         Hlp1.Cursor = Cursors.Hand
     End Sub
     ''' <summary>

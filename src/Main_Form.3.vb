@@ -240,7 +240,7 @@ Partial Public Class Main_Form
         Next
     End Sub
 
-    Private Sub DGV_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DGV_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV.CellEndEdit
         Dim row, col As Integer
         ' DBNull entries, and those for which check_numeric returns 1, become 0 before the checks
         ' below run.
@@ -262,7 +262,7 @@ Partial Public Class Main_Form
         Next
     End Sub
 
-    Private Sub New_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub New_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles New_Button.Click
         clear_data()
         Prid.Items.Clear()
         Prid.BackColor = Color.White
@@ -270,7 +270,7 @@ Partial Public Class Main_Form
         GCTBC.SelectTab(0)
     End Sub
 
-    Private Sub Save_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Save_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_Button.Click
         Dim PID_check As Grid_Current_DataDataSet.IGDATA_MainRow
         If Prid.Text = "" Then
             ok = MsgBox("Empty record can not be saved", , "Grid Current Calculations\Error") : chk = 1 : Prid.Focus() : Exit Sub

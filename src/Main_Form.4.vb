@@ -251,7 +251,7 @@ Partial Public Class Main_Form
     ''' This fills the ID list from the first column of every row in BindingSource2. The list is
     ''' pink while it holds saved IDs.
     ''' </summary>
-    Private Sub Open_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Open_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Open_Button.Click
         Dim RowIndex, ccc As Integer
         Dim Grid_Current_DataDataSetRow As DataRowView
         clear_data()
@@ -280,7 +280,7 @@ Partial Public Class Main_Form
     ''' Loads the saved project into the grid that matches its method, then reruns the checks and
     ''' calculations for that method.
     ''' </summary>
-    Private Sub Prid_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Prid_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Prid.SelectedIndexChanged
         Dim main_record As Grid_Current_DataDataSet.IGDATA_MainRow
         Dim record As Grid_Current_DataDataSet.IGDATARow
         Dim EnteredID As String
@@ -413,7 +413,7 @@ Partial Public Class Main_Form
         Next
     End Sub
 
-    Private Sub Delete_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Delete_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Delete_Button.Click
         Dim abc As Integer = Me.BindingSource2.Count
         If abc = 0 Then
             ok = MsgBox("File is Empty", MsgBoxStyle.OkOnly, "Grid Current Calculator\Error")

@@ -6,7 +6,7 @@ Partial Public Class Main_Form
     ''' Switching method clears the line count and the grids of the chosen method, so entries made
     ''' for the other method do not carry over.
     ''' </summary>
-    Private Sub Methods_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Methods_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles Methods.SelectedIndexChanged
         If Methods.SelectedIndex = 0 Then
             GB4.Visible = True
             GB5.Visible = False
@@ -44,7 +44,7 @@ Partial Public Class Main_Form
             Show_DGV.RowCount = 0
         End If
     End Sub
-    Private Sub Check_Errors_Button_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Check_Errors_Button_Click(sender As System.Object, e As System.EventArgs) Handles Check_Errors_Button.Click
         ' chk is a field, so it must be cleared before each run or one earlier failure would stop
         ' the move to the next tab every time.
         chk = 0
@@ -272,4 +272,28 @@ Partial Public Class Main_Form
         Catch ex As Exception
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Returns 1 when the value holds a character that cannot be part of a number, else 0. Signs
+    ''' and points pass in any count: decimal_pt, plus and minus give their own messages.
+    ''' </summary>
+    Private Function check_numeric(ByVal value As Object) As Integer
+        For Each c As Char In Convert.ToString(value)
+            If Not (Char.IsDigit(c) Or c = "." Or c = "+" Or c = "-") Then Return 1
+        Next
+        Return 0
+    End Function
+
+    ' How many '.', '+' and '-' the value holds; an empty cell (Nothing) holds none.
+    Private Function decimal_pt(ByVal value As Object) As Integer
+        Return Split(Convert.ToString(value), ".").Length - 1
+    End Function
+
+    Private Function plus(ByVal value As Object) As Integer
+        Return Split(Convert.ToString(value), "+").Length - 1
+    End Function
+
+    Private Function minus(ByVal value As Object) As Integer
+        Return Split(Convert.ToString(value), "-").Length - 1
+    End Function
 End Class

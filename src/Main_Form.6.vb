@@ -130,7 +130,7 @@ Partial Public Class Main_Form
     ''' Sizes the grid for the selected method to the chosen number of lines and numbers the rows
     ''' from 1 in column 0. Method 0 uses DGV and method 1 uses LDGV1.
     ''' </summary>
-    Private Sub NLines_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NLines_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NLines.SelectedIndexChanged
         If (NLines.SelectedIndex < 0) Then
         Else
             If (Methods.SelectedIndex = 0) Then
@@ -154,7 +154,7 @@ Partial Public Class Main_Form
         End If
     End Sub
 
-    Private Sub GCTBC_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GCTBC_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GCTBC.SelectedIndexChanged
         ' Selecting either results tab re-runs the checks and the calculation. check_Errors_1 is
         ' shared by both methods, and then the method-specific check runs. Nothing is recalculated
         ' if any check fails.
@@ -266,7 +266,7 @@ Partial Public Class Main_Form
     ''' Runs the same check, calculate and show sequence as the tab change, then opens the results
     ''' tab.
     ''' </summary>
-    Private Sub Calculate_Button_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Calculate_Button_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Calculate_Button_1.Click
         chk = 0 : Call check_Errors_1() : If (chk = 1) Then Exit Sub
 
         chk = 0 : Call check_Errors_2() : If (chk = 1) Then Exit Sub
@@ -275,7 +275,7 @@ Partial Public Class Main_Form
     End Sub
 
 
-    Private Sub Calculate_Button_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Calculate_Button_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Calculate_Button_2.Click
 
         chk = 0 : Call check_Errors_1() : If (chk = 1) Then Exit Sub
 
@@ -287,11 +287,11 @@ Partial Public Class Main_Form
     End Sub
 
 
-    Private Sub Help_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Help_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Help_Button.Click
         Help_Form.Show()
     End Sub
 
-    Private Sub Print_Button_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Print_Button_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Print_Button_1.Click
 
         ' The report database is expected beside the executable.
         s = Application.StartupPath & "\Grid_Current_Data.mdb"

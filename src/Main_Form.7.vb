@@ -13,7 +13,7 @@ Partial Public Class Main_Form
     ''' Prints the selected record through one of two report layouts, chosen by Methods. Both stop
     ''' early when there are no records or no record id.
     ''' </summary>
-    Private Sub Print_Button_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Print_Button_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Print_Button_2.Click
         ' The Access database must sit in the program's startup folder.
         s = Application.StartupPath & "\Grid_Current_Data.mdb"
         Dim Row As Integer = Me.BindingSource2.Count

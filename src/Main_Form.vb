@@ -256,6 +256,49 @@ Partial Public Class Main_Form
     ''' file. Removing that Imports leaves this name unresolved or bound to a different Table type.
     ''' </summary>
     Dim crTable As Table
+    Dim designed_size As Size
+
+    Private Sub Main_Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Saved projects are read from the database, so Open lists those of earlier sessions.
+        Me.IGDATA_MainTableAdapter.Fill(Me.Grid_Current_DataDataSet.IGDATA_Main)
+        Me.IGDATATableAdapter.Fill(Me.Grid_Current_DataDataSet.IGDATA)
+        DL.Text = Format(Now, "dd-MMM-yyyy hh:mm:ss tt")
+        designed_size = Me.Size
+    End Sub
+
+    Private Sub Main_Form_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        ' Once the form is laid out, every resize snaps the window back to that size, so its size
+        ' stays fixed.
+        If Not designed_size.IsEmpty Then Me.Size = designed_size
+    End Sub
+
+    ''' <summary>
+    ''' Clears the form back to a new project. The ID list is emptied with its handler detached, so
+    ''' Prid_SelectedIndexChanged does not run for an ID that is not saved.
+    ''' </summary>
+    Private Sub clear_data()
+        RemoveHandler Prid.SelectedIndexChanged, AddressOf Prid_SelectedIndexChanged
+        Prid.SelectedIndex = -1
+        Prid.Text = ""
+        AddHandler Prid.SelectedIndexChanged, AddressOf Prid_SelectedIndexChanged
+        Prdesc.Text = ""
+        Methods.SelectedIndex = -1
+        RgT.Text = ""
+        FY.Text = ""
+        SR.Text = ""
+        NLines.SelectedIndex = -1
+        DGV.RowCount = 0
+        LDGV1.RowCount = 0
+        LDGV2.RowCount = 0
+        Show_DGV.RowCount = 0
+        GCR.Text = ""
+        GCI.Text = ""
+        GCM.Text = ""
+        GCPA.Text = ""
+        RS1.Text = ""
+        RS2.Text = ""
+        RS3.Text = ""
+    End Sub
 
 
 End Class
