@@ -142,6 +142,13 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub WindowKeepsItsSize()
+        Dim designed As Drawing.Size = Form.Size
+        Form.Size = New Drawing.Size(500, 400)
+        Assert.Equal(designed, Form.Size)
+    End Sub
+
+    <Fact>
     Public Sub NewClearsTheForm()
         EnterMethod1("P1")
         Click(Form.Calculate_Button_1)
