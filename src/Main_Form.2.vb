@@ -267,20 +267,24 @@ Partial Public Class Main_Form
             nphw = LDGV1.Rows(k).Cells(2).Value
             For m = 1 To nphw
                 ' Column 0 is the 1-based line number. A line's phase conductors come first, then
-                ' its earth wires.
+                ' its earth wires. A row keeps its co-ordinates while it holds the same wire of the
+                ' same line; a row that now holds another wire is reset to 0.
+                If LDGV2.Rows(i).Cells(0).Value <> k + 1 Or LDGV2.Rows(i).Cells(1).Value <> "Phase Conductor-" + Trim(Str(m)) Then
+                    LDGV2.Rows(i).Cells(2).Value = 0
+                    LDGV2.Rows(i).Cells(3).Value = 0
+                End If
                 LDGV2.Rows(i).Cells(0).Value = k + 1
                 LDGV2.Rows(i).Cells(1).Value = "Phase Conductor-" + Trim(Str(m))
-                ' Every edit of any LDGV1 cell rebuilds LDGV2 and resets all its values to 0.
-                LDGV2.Rows(i).Cells(2).Value = 0
-                LDGV2.Rows(i).Cells(3).Value = 0
                 i = i + 1
             Next
             nsw = LDGV1.Rows(k).Cells(3).Value
             For m = 1 To nsw
+                If LDGV2.Rows(i).Cells(0).Value <> k + 1 Or LDGV2.Rows(i).Cells(1).Value <> "Earth Wire-" + Trim(Str(m)) Then
+                    LDGV2.Rows(i).Cells(2).Value = 0
+                    LDGV2.Rows(i).Cells(3).Value = 0
+                End If
                 LDGV2.Rows(i).Cells(0).Value = k + 1
                 LDGV2.Rows(i).Cells(1).Value = "Earth Wire-" + Trim(Str(m))
-                LDGV2.Rows(i).Cells(2).Value = 0
-                LDGV2.Rows(i).Cells(3).Value = 0
                 i = i + 1
             Next
         Next

@@ -40,7 +40,7 @@ Partial Public Class Main_Form
         End If
 
         For no As Integer = 1 To NOL
-            EnteredID = Prid.Text & Trim(Str(no))
+            EnteredID = Prid.Text & "-" & Trim(Str(no))
             GCRow = Grid_Current_DataDataSet.IGDATA.FindByPid(EnteredID)
             If GCRow Is Nothing Then
                 NewGCRow = Grid_Current_DataDataSet.IGDATA.NewIGDATARow()
@@ -296,7 +296,7 @@ Partial Public Class Main_Form
 
         If Methods.SelectedIndex = 0 Then
             For no = 1 To dp
-                EnteredID = Prid.Text & Trim(Str(no))
+                EnteredID = Prid.Text & "-" & Trim(Str(no))
                 record = Grid_Current_DataDataSet.IGDATA.FindByPid(EnteredID)
 
                 DL.Text = record.Dod
@@ -321,13 +321,14 @@ Partial Public Class Main_Form
             ' row 0.
             qq = 0
             For no = 1 To dp
-                EnteredID = Prid.Text & Trim(Str(no))
+                EnteredID = Prid.Text & "-" & Trim(Str(no))
                 record = Grid_Current_DataDataSet.IGDATA.FindByPid(EnteredID)
                 DL.Text = record.Dod
                 Prdesc.Text = record.Pdesc
                 ' The row count saved as Npelines is restored before fill_phase_earth writes into
-                ' those rows.
+                ' those rows, and Check_Errors_3 checks those rows.
                 LDGV2.RowCount = recs
+                NOLPE = recs
                 RgT.Text = record.Rgt
                 NLines.SelectedIndex = Val(record.Nlines)
                 FY.Text = record.FY
@@ -449,18 +450,20 @@ Partial Public Class Main_Form
         Dim GCRowMain As Grid_Current_DataDataSet.IGDATA_MainRow
         Dim EnteredID As String
         Dim no As Integer
+        Dim dp As Integer = NOL
         GCRowMain = Me.Grid_Current_DataDataSet.IGDATA_Main.FindByPid(Prid.Text)
         If Not GCRowMain Is Nothing Then
+            dp = Val(GCRowMain.Lines)
             ' Delete only marks the row. The following Update is what removes it from the
             ' database.
             GCRowMain.Delete()
             Me.IGDATA_MainTableAdapter.Update(Me.Grid_Current_DataDataSet.IGDATA_Main)
         End If
 
-        ' Line rows are looked up with the current NOL from the form, so only line numbers up to
-        ' NOL are removed.
-        For no = 1 To NOL
-            EnteredID = Prid.Text & Trim(Str(no))
+        ' Line rows are looked up with the line count saved in the project's main row, whatever
+        ' the form's count is now.
+        For no = 1 To dp
+            EnteredID = Prid.Text & "-" & Trim(Str(no))
             record = Grid_Current_DataDataSet.IGDATA.FindByPid(EnteredID)
             If Not record Is Nothing Then
                 record.Delete()

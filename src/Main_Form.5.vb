@@ -156,8 +156,7 @@ Partial Public Class Main_Form
     ''' and imaginary parts of Ze, Zm and Ir.
     ''' </summary>
     Private Sub check_Errors_2()
-        ' Any exception, such as DGV holding fewer than NOL rows, ends the checks with no message
-        ' and leaves chk as it was.
+        ' Any exception ends the checks with its message and sets chk to 1.
         Try
             If (NLines.SelectedIndex < 0) Then
                 ok = MsgBox("Number of transmission lines and feeders cannot be null. Error in the entry.", vbOKOnly, "Grid Current Calculations\Error")
@@ -170,7 +169,7 @@ Partial Public Class Main_Form
             NOL = NLines.SelectedIndex + 1
             For i = 1 To NOL
                 ' Cells are checked in column order and the first failure ends the method.
-                If DGV.Rows(i - 1).Cells(1).Value = "" Then
+                If Convert.ToString(DGV.Rows(i - 1).Cells(1).Value) = "" Then
                     ok = MsgBox("Line Description cannot be null. Error in the entry.", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1
                     GCTBC.SelectTab(1)
@@ -178,7 +177,7 @@ Partial Public Class Main_Form
                 End If
                 ' A return value of 1 from check_numeric counts as a failure, the same as an empty
                 ' cell.
-                If DGV.Rows(i - 1).Cells(2).Value = "" Or check_numeric(DGV.Rows(i - 1).Cells(2).Value) = 1 Then
+                If Convert.ToString(DGV.Rows(i - 1).Cells(2).Value) = "" Or check_numeric(DGV.Rows(i - 1).Cells(2).Value) = 1 Then
                     ' Only this column has its invalid entry overwritten with 0 before the
                     ' message; the other columns keep what was typed.
                     DGV.Rows(i - 1).Cells(2).Value = 0
@@ -187,31 +186,31 @@ Partial Public Class Main_Form
                     GCTBC.SelectTab(1)
                     Exit Sub
                 End If
-                If DGV.Rows(i - 1).Cells(3).Value = "" Or check_numeric(DGV.Rows(i - 1).Cells(3).Value) = 1 Then
+                If Convert.ToString(DGV.Rows(i - 1).Cells(3).Value) = "" Or check_numeric(DGV.Rows(i - 1).Cells(3).Value) = 1 Then
                     ok = MsgBox("Ze - Imaginary Part Value cannot be null. Error in the entry.", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1
                     GCTBC.SelectTab(1)
                     Exit Sub
                 End If
-                If DGV.Rows(i - 1).Cells(4).Value = "" Or check_numeric(DGV.Rows(i - 1).Cells(4).Value) = 1 Then
+                If Convert.ToString(DGV.Rows(i - 1).Cells(4).Value) = "" Or check_numeric(DGV.Rows(i - 1).Cells(4).Value) = 1 Then
                     ok = MsgBox("Zm - Real Part Value cannot be null. Error in the entry.", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1
                     GCTBC.SelectTab(1)
                     Exit Sub
                 End If
-                If DGV.Rows(i - 1).Cells(5).Value = "" Or check_numeric(DGV.Rows(i - 1).Cells(5).Value) = 1 Then
+                If Convert.ToString(DGV.Rows(i - 1).Cells(5).Value) = "" Or check_numeric(DGV.Rows(i - 1).Cells(5).Value) = 1 Then
                     ok = MsgBox("Zm - Imaginary Part Value cannot be null. Error in the entry.", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1
                     GCTBC.SelectTab(1)
                     Exit Sub
                 End If
-                If DGV.Rows(i - 1).Cells(6).Value = "" Or check_numeric(DGV.Rows(i - 1).Cells(6).Value) = 1 Then
+                If Convert.ToString(DGV.Rows(i - 1).Cells(6).Value) = "" Or check_numeric(DGV.Rows(i - 1).Cells(6).Value) = 1 Then
                     ok = MsgBox("Ir - Real Part Value cannot be null. Error in the entry.", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1
                     GCTBC.SelectTab(1)
                     Exit Sub
                 End If
-                If DGV.Rows(i - 1).Cells(7).Value = "" Or check_numeric(DGV.Rows(i - 1).Cells(7).Value) = 1 Then
+                If Convert.ToString(DGV.Rows(i - 1).Cells(7).Value) = "" Or check_numeric(DGV.Rows(i - 1).Cells(7).Value) = 1 Then
                     ok = MsgBox("Ir - Imaginary Part Value cannot be null. Error in the entry.", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1
                     GCTBC.SelectTab(1)
@@ -270,6 +269,9 @@ Partial Public Class Main_Form
                 Next
             Next
         Catch ex As Exception
+            ok = MsgBox(ex.Message, vbOKOnly, "Grid Current Calculations\Error")
+            chk = 1
+            GCTBC.SelectTab(1)
         End Try
     End Sub
 

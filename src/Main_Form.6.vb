@@ -26,31 +26,31 @@ Partial Public Class Main_Form
             For i = 1 To NLines.SelectedIndex + 1
                 ' Cell 1 is free text. Cells 2 to 9 must be non-empty, and check_numeric must not
                 ' return 1 for them.
-                If (LDGV1.Rows(i - 1).Cells(1).Value = "") Then
+                If (Convert.ToString(LDGV1.Rows(i - 1).Cells(1).Value) = "") Then
                     ok = MsgBox("Line Description cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
-                ElseIf (LDGV1.Rows(i - 1).Cells(2).Value = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(2).Value) = 1) Then
+                ElseIf (Convert.ToString(LDGV1.Rows(i - 1).Cells(2).Value) = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(2).Value) = 1) Then
                     ok = MsgBox("No. of phase conductors cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
-                ElseIf (LDGV1.Rows(i - 1).Cells(3).Value = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(3).Value) = 1) Then
+                ElseIf (Convert.ToString(LDGV1.Rows(i - 1).Cells(3).Value) = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(3).Value) = 1) Then
                     ok = MsgBox("No. of earth wires cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
-                ElseIf (LDGV1.Rows(i - 1).Cells(4).Value = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(4).Value) = 1) Then
+                ElseIf (Convert.ToString(LDGV1.Rows(i - 1).Cells(4).Value) = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(4).Value) = 1) Then
                     ok = MsgBox("Rc - Resistance of the earth wire cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
-                ElseIf (LDGV1.Rows(i - 1).Cells(5).Value = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(5).Value) = 1) Then
+                ElseIf (Convert.ToString(LDGV1.Rows(i - 1).Cells(5).Value) = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(5).Value) = 1) Then
                     ok = MsgBox("GMR - Gemetric Mean Radius of the earth wire cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
-                ElseIf (LDGV1.Rows(i - 1).Cells(6).Value = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(6).Value) = 1) Then
+                ElseIf (Convert.ToString(LDGV1.Rows(i - 1).Cells(6).Value) = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(6).Value) = 1) Then
                     ok = MsgBox("Ls - Average span length of the line cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
-                ElseIf (LDGV1.Rows(i - 1).Cells(7).Value = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(7).Value) = 1) Then
+                ElseIf (Convert.ToString(LDGV1.Rows(i - 1).Cells(7).Value) = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(7).Value) = 1) Then
                     ok = MsgBox("Rt - Average tower footing resistance cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
-                ElseIf (LDGV1.Rows(i - 1).Cells(8).Value = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(8).Value) = 1) Then
+                ElseIf (Convert.ToString(LDGV1.Rows(i - 1).Cells(8).Value) = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(8).Value) = 1) Then
                     ok = MsgBox("Ir - Real Part Value cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
-                ElseIf (LDGV1.Rows(i - 1).Cells(9).Value = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(9).Value) = 1) Then
+                ElseIf (Convert.ToString(LDGV1.Rows(i - 1).Cells(9).Value) = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(9).Value) = 1) Then
                     ok = MsgBox("Ir - Imaginary Part Value cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                 End If
@@ -117,6 +117,8 @@ Partial Public Class Main_Form
             Next
 
         Catch ex As Exception
+            ok = MsgBox(ex.Message, 0, "Grid Current Calculations\Error")
+            chk = 1 : GCTBC.SelectTab(1)
         End Try
     End Sub
 
@@ -305,7 +307,7 @@ Partial Public Class Main_Form
             Prid.Focus()
         Else
             ' Both reports are created, but only the one matching Methods.SelectedIndex is bound
-            ' and shown.
+            ' and shown; the other is disposed.
             Dim report As SUMMARY_1 = New SUMMARY_1
             Dim report_2 As SUMMARY_2 = New SUMMARY_2
             If Methods.SelectedIndex = 0 Then
@@ -316,12 +318,12 @@ Partial Public Class Main_Form
                 Next
                 Dim page1 As String = ""
                 For i = 1 To NOL
-                    ' Builds one equality term per line. The record id is the Prid text followed
-                    ' by the line number. Quotes are doubled to keep the text a valid report
+                    ' Builds one equality term per line. The record id is the Prid text, a dash
+                    ' and the line number. Quotes are doubled to keep the text a valid report
                     ' string literal, and Trim drops the leading space Str puts before a positive
-                    ' number. For Prid "A" and NOL 2 this gives {igdata.pid} ='A1'or{igdata.pid}
-                    ' ='A2'or.
-                    page1 += "{igdata.pid} ='" & Replace(Prid.Text, "'", "''") & Trim(Str(i)) & "'or"
+                    ' number. For Prid "A" and NOL 2 this gives {igdata.pid} ='A-1'or{igdata.pid}
+                    ' ='A-2'or.
+                    page1 += "{igdata.pid} ='" & Replace(Prid.Text, "'", "''") & "-" & Trim(Str(i)) & "'or"
                 Next
                 ' Drops the trailing "or". NOL must be at least 1 here, because an empty string
                 ' would give Mid a negative length, which raises an exception.
@@ -340,7 +342,7 @@ Partial Public Class Main_Form
                 Next
                 Dim page1 As String = ""
                 For i = 1 To NOL
-                    page1 += "{igdata.pid} ='" & Replace(Prid.Text, "'", "''") & Trim(Str(i)) & "'or"
+                    page1 += "{igdata.pid} ='" & Replace(Prid.Text, "'", "''") & "-" & Trim(Str(i)) & "'or"
                 Next
                 myQuery = Microsoft.VisualBasic.Mid(page1, 1, Len(page1) - 2)
                 Print_Form.CrystalReportViewer1.RefreshReport()
@@ -349,6 +351,8 @@ Partial Public Class Main_Form
                 Print_Form.CrystalReportViewer1.RefreshReport()
                 Print_Form.Show()
             End If
+            If Methods.SelectedIndex <> 0 Then report.Dispose()
+            If Methods.SelectedIndex <> 1 Then report_2.Dispose()
 
 
         End If

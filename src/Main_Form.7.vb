@@ -39,9 +39,9 @@ Partial Public Class Main_Form
             Next
             Dim S1 As String = ""
             ' NOL must be at least 1. For example, Prid "A" with NOL 2 builds {igdata.pid}
-            ' ='A1'or{igdata.pid} ='A2'or.
+            ' ='A-1'or{igdata.pid} ='A-2'or; quotes in Prid are doubled.
             For X As Integer = 1 To NOL
-                S1 = S1 + "{igdata.pid} ='" + Prid.Text + Trim(Str(X)) + "'" + "or"
+                S1 = S1 + "{igdata.pid} ='" + Replace(Prid.Text, "'", "''") + "-" + Trim(Str(X)) + "'" + "or"
             Next
 
             ' Mid drops the trailing "or". With NOL zero the string is empty and the length passed
@@ -65,7 +65,7 @@ Partial Public Class Main_Form
 
             Dim S1 As String = ""
             For X As Integer = 1 To NOL
-                S1 = S1 + "{igdata.pid} ='" + Prid.Text + Trim(Str(X)) + "'" + "or"
+                S1 = S1 + "{igdata.pid} ='" + Replace(Prid.Text, "'", "''") + "-" + Trim(Str(X)) + "'" + "or"
             Next
 
             myQuery = Mid(S1, 1, Len(S1) - 2)
@@ -77,6 +77,9 @@ Partial Public Class Main_Form
             End With
             Print_Form.Show()
         End If
+        ' The report that is not shown is disposed.
+        If Methods.SelectedIndex <> 0 Then crRep.Dispose()
+        If Methods.SelectedIndex <> 1 Then ReportDocument.Dispose()
     End Sub
 #End Region
 

@@ -4,6 +4,8 @@
 Namespace CrystalDecisions.CrystalReports.Engine
 
     Public Class ReportClass
+        Inherits System.ComponentModel.Component
+
         Public ReadOnly Property DataSourceConnections As New DataSourceConnections
         Public ReadOnly Property Database As New Database
 

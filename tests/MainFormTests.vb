@@ -67,6 +67,10 @@ Public Class MainFormTests
         Assert.Equal({1, 1, 1, 2}, Form.LDGV2.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(0).Value))
         EditCell(Form.LDGV2, 0, 2, "x")
         Assert.Equal(0, Form.LDGV2.Rows(0).Cells(2).Value)
+        ' Editing the line grid keeps the wire co-ordinates already entered.
+        EditCell(Form.LDGV2, 3, 3, "7")
+        EditCell(Form.LDGV1, 1, 4, "0.5")
+        Assert.Equal("7", Form.LDGV2.Rows(3).Cells(3).Value)
     End Sub
 
     <Fact>
@@ -87,6 +91,11 @@ Public Class MainFormTests
         Form.DGV.Rows(0).Cells(6).Value = ""
         Assert.Equal({"Ir - Real Part Value cannot be null. Error in the entry."}, Click(Form.Calculate_Button_1))
         Assert.Equal(1, Form.GCTBC.SelectedIndex)
+        Assert.Equal("12345678.9999", Form.GCR.Text)
+        ' A cleared cell holds DBNull.
+        EnterMethod1("P1")
+        Form.DGV.Rows(0).Cells(1).Value = DBNull.Value
+        Assert.Equal({"Line Description cannot be null. Error in the entry."}, Click(Form.Calculate_Button_1))
         Assert.Equal("12345678.9999", Form.GCR.Text)
     End Sub
 
@@ -130,6 +139,10 @@ Public Class MainFormTests
         Form.LDGV2.Rows(1).Cells(2).Value = "0"
         Form.LDGV2.Rows(1).Cells(3).Value = "2.0.0"
         Assert.Equal({"Decimal point cannot be more than ONE"}, Click(Form.Calculate_Button_2))
+        EnterMethod2("P2")
+        Form.LDGV1.Rows(0).Cells(1).Value = DBNull.Value
+        Assert.Equal({"Line Description cannot be null. Error in the entry."}, Click(Form.Calculate_Button_2))
+        Assert.Equal(1, Form.GCTBC.SelectedIndex)
     End Sub
 
     <Fact>

@@ -23,7 +23,7 @@ Public Class PrintTests
     Private Shared Function Expected(ByVal report As String, ByVal id As String) As String
         Dim location As String = Application.StartupPath & "\Grid_Current_Data.mdb"
         Return String.Join(Environment.NewLine, {"Report: " & report & ".rpt", "Database: " & location, "Table IGDATA: " & location,
-                                    "Selection formula: {igdata.pid} ='" & id & "1'"})
+                                    "Selection formula: {igdata.pid} ='" & id & "-1'"})
     End Function
 
     <Fact>

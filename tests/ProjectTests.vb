@@ -7,15 +7,26 @@ Public Class ProjectTests
         EnterMethod1("P1")
         Assert.Equal({"New Record Saved"}, Click(Form.Save_Button))
         Assert.Equal("Substation P1", Saved("SELECT Pdesc FROM IGDATA_Main WHERE Pid = 'P1'"))
-        Assert.Equal("500.0000", Saved("SELECT GCR FROM IGDATA WHERE Pid = 'P11'"))
+        Assert.Equal("500.0000", Saved("SELECT GCR FROM IGDATA WHERE Pid = 'P1-1'"))
         Const Replace As String = "Project Id already exists. Do you want to replace the existing record?"
         EnterMethod1("P1")
         Form.Prdesc.Text = "Changed"
         Assert.Equal({Replace}, Answer(Sub() Form.Save_Button.PerformClick(), DialogResult.No))
-        Assert.Equal("Substation P1", Saved("SELECT Pdesc FROM IGDATA WHERE Pid = 'P11'"))
+        Assert.Equal("Substation P1", Saved("SELECT Pdesc FROM IGDATA WHERE Pid = 'P1-1'"))
         Assert.Equal({Replace, "Current Record Record Updated"}, Answer(Sub() Form.Save_Button.PerformClick(), DialogResult.Yes))
-        Assert.Equal("Changed", Saved("SELECT Pdesc FROM IGDATA WHERE Pid = 'P11'"))
+        Assert.Equal("Changed", Saved("SELECT Pdesc FROM IGDATA WHERE Pid = 'P1-1'"))
         Assert.Equal(1L, Saved("SELECT COUNT(*) FROM IGDATA_Main"))
+        ' Project P's eleventh line and project P1's first line are kept apart.
+        EnterMethod1("P")
+        Form.NLines.SelectedIndex = 10
+        For row As Integer = 1 To 10
+            For column As Integer = 1 To 7
+                Form.DGV.Rows(row).Cells(column).Value = Form.DGV.Rows(0).Cells(column).Value
+            Next
+        Next
+        Assert.Equal({"New Record Saved"}, Click(Form.Save_Button))
+        Assert.Equal(12L, Saved("SELECT COUNT(*) FROM IGDATA"))
+        Assert.Equal("Changed", Saved("SELECT Pdesc FROM IGDATA WHERE Pid_print = 'P1'"))
     End Sub
 
     <Fact>
@@ -34,7 +45,7 @@ Public Class ProjectTests
         Click(Form.Save_Button)
         EnterMethod2("P2")
         Assert.Equal({"New Record Saved"}, Click(Form.Save_Button))
-        Assert.Equal("0,20", Saved("SELECT EarthXZ FROM IGDATA WHERE Pid = 'P21'"))
+        Assert.Equal("0,20", Saved("SELECT EarthXZ FROM IGDATA WHERE Pid = 'P2-1'"))
         Form.Close()
         Form = OpenForm()
         Click(Form.Open_Button)
@@ -44,6 +55,11 @@ Public Class ProjectTests
         Form.Prid.SelectedIndex = 1
         Assert.Equal({"50", "100", "Line B"}, {Form.FY.Text, Form.SR.Text, Form.LDGV1.Rows(0).Cells(1).Value})
         Assert.Equal({"Earth Wire-1", "0", "20"}, {Form.LDGV2.Rows(1).Cells(1).Value, Form.LDGV2.Rows(1).Cells(2).Value, Form.LDGV2.Rows(1).Cells(3).Value})
+        Assert.Equal(480.863, CDbl(Form.GCR.Text), 1)
+        ' Once the wire rows have been changed, a project still loads.
+        EditCell(Form.LDGV1, 0, 2, "3")
+        Form.Prid.SelectedIndex = 0
+        Assert.Empty(Answer(Sub() Form.Prid.SelectedIndex = 1))
         Assert.Equal(480.863, CDbl(Form.GCR.Text), 1)
     End Sub
 
