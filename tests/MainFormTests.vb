@@ -92,11 +92,12 @@ Public Class MainFormTests
         Assert.Equal({"Ir - Real Part Value cannot be null. Error in the entry."}, Click(Form.Calculate_Button_1))
         Assert.Equal(1, Form.GCTBC.SelectedIndex)
         Assert.Equal("12345678.9999", Form.GCR.Text)
-        ' A cleared cell holds DBNull.
+        ' A calculation leaves numbers in the grid; the checks still read every cell after it.
         EnterMethod1("P1")
-        Form.DGV.Rows(0).Cells(1).Value = DBNull.Value
-        Assert.Equal({"Line Description cannot be null. Error in the entry."}, Click(Form.Calculate_Button_1))
-        Assert.Equal("12345678.9999", Form.GCR.Text)
+        Click(Form.Calculate_Button_1)
+        Form.DGV.Rows(0).Cells(4).Value = ""
+        Assert.Equal({"Zm - Real Part Value cannot be null. Error in the entry."}, Click(Form.Calculate_Button_1))
+        Assert.Equal(1, Form.GCTBC.SelectedIndex)
     End Sub
 
     <Fact>
@@ -139,6 +140,7 @@ Public Class MainFormTests
         Form.LDGV2.Rows(1).Cells(2).Value = "0"
         Form.LDGV2.Rows(1).Cells(3).Value = "2.0.0"
         Assert.Equal({"Decimal point cannot be more than ONE"}, Click(Form.Calculate_Button_2))
+        ' A cleared cell holds DBNull.
         EnterMethod2("P2")
         Form.LDGV1.Rows(0).Cells(1).Value = DBNull.Value
         Assert.Equal({"Line Description cannot be null. Error in the entry."}, Click(Form.Calculate_Button_2))
