@@ -1,13 +1,5 @@
-Imports System.Data.OleDb
-Imports System.IO
-Imports System.IO.Path
-Imports CrystalDecisions.CrystalReports.Engine
-
 Partial Public Class Main_Form
-    Inherits System.Windows.Forms.Form
 
-#Region "Declaration"
-#End Region
 #Region "Print Button"
     ''' <summary>
     ''' Prints the selected record through one of two report layouts, chosen by Methods. Both stop

@@ -1,6 +1,5 @@
 Option Explicit On
 Partial Public Class Main_Form
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Switching method clears the line count and the grids of the chosen method, so entries made

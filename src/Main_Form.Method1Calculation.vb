@@ -1,5 +1,4 @@
 Partial Public Class Main_Form
-    Inherits System.Windows.Forms.Form
 
     Private Sub do_calculations_1()
         Rg = Val(RgT.Text)

@@ -1,7 +1,6 @@
 Imports System.Math
 
 Partial Public Class Main_Form
-    Inherits System.Windows.Forms.Form
 
     Private Sub do_calculations_2()
         Dim row, col, ew, ph, wireRow, piv, maxRow, size As Integer, factor, valA, valB, valC As Single, mag, ang, realPart, imagPart As Double

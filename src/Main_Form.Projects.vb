@@ -1,8 +1,4 @@
 Partial Public Class Main_Form
-    Inherits System.Windows.Forms.Form
-
-    'Global Variables Error Checks Variables
-    'Global Calculations Variables
 
     ''' <summary>
     ''' Saves the project row to IGDATA_Main and one row per line to IGDATA. New IDs are added and

@@ -1,13 +1,8 @@
-Imports System.Math
-Imports System.Object
-Imports CrystalDecisions.CrystalReports.Engine
-
 Partial Public Class Main_Form
-    Inherits System.Windows.Forms.Form
 
 #Region "Checking For Errors"
 
-#Region "Method 3 missing data entry"
+#Region "Method 2 missing data entry"
 
     ''' <summary>
     ''' Validates the line data for the second method. It stops at the first bad entry, shows the
@@ -263,7 +258,7 @@ Partial Public Class Main_Form
 
 #End Region
 
-#Region "Buttons --> Calculate - Print - Help - Reset "
+#Region "Buttons --> Calculate - Print - Help"
     ''' <summary>
     ''' Runs the same check, calculate and show sequence as the tab change, then opens the results
     ''' tab.
