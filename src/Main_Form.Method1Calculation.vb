@@ -148,7 +148,6 @@ Partial Public Class Main_Form
         DGV.RowCount = NOL
         For i = 0 To NOL - 1
             DGV.Rows(i).Cells(0).Value = i + 1
-            DGV.Rows(i).Cells(1).Value = DGV.Rows(i).Cells(1).Value
             DGV.Rows(i).Cells(2).Value = Zer(i)
             DGV.Rows(i).Cells(3).Value = Zei(i)
             DGV.Rows(i).Cells(4).Value = Zmr(i)
@@ -201,53 +200,53 @@ Partial Public Class Main_Form
         End If
     End Sub
     Private Sub LDGV1_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles LDGV1.CellEndEdit
-        Dim jN, N, k, i, m As Integer
-        For jN = 1 To NLines.SelectedIndex + 1
+        Dim row, col, k, i, m As Integer
+        For row = 1 To NLines.SelectedIndex + 1
             ' A cell that is DBNull or that check_numeric returns 1 for is reset to 0 before the
             ' second pass reads it.
-            If (IsDBNull(LDGV1.Rows(jN - 1).Cells(2).Value) = True) Or (check_numeric(LDGV1.Rows(jN - 1).Cells(2).Value) = 1) Then
-                LDGV1.Rows(jN - 1).Cells(2).Value = 0
+            If (IsDBNull(LDGV1.Rows(row - 1).Cells(2).Value) = True) Or (check_numeric(LDGV1.Rows(row - 1).Cells(2).Value) = 1) Then
+                LDGV1.Rows(row - 1).Cells(2).Value = 0
             End If
-            If (IsDBNull(LDGV1.Rows(jN - 1).Cells(3).Value) = True) Or (check_numeric(LDGV1.Rows(jN - 1).Cells(3).Value) = 1) Then
-                LDGV1.Rows(jN - 1).Cells(3).Value = 0
+            If (IsDBNull(LDGV1.Rows(row - 1).Cells(3).Value) = True) Or (check_numeric(LDGV1.Rows(row - 1).Cells(3).Value) = 1) Then
+                LDGV1.Rows(row - 1).Cells(3).Value = 0
             End If
-            If (IsDBNull(LDGV1.Rows(jN - 1).Cells(4).Value) = True) Or (check_numeric(LDGV1.Rows(jN - 1).Cells(4).Value) = 1) Then
-                LDGV1.Rows(jN - 1).Cells(4).Value = 0
+            If (IsDBNull(LDGV1.Rows(row - 1).Cells(4).Value) = True) Or (check_numeric(LDGV1.Rows(row - 1).Cells(4).Value) = 1) Then
+                LDGV1.Rows(row - 1).Cells(4).Value = 0
             End If
-            If (IsDBNull(LDGV1.Rows(jN - 1).Cells(5).Value) = True) Or (check_numeric(LDGV1.Rows(jN - 1).Cells(5).Value) = 1) Then
-                LDGV1.Rows(jN - 1).Cells(5).Value = 0
+            If (IsDBNull(LDGV1.Rows(row - 1).Cells(5).Value) = True) Or (check_numeric(LDGV1.Rows(row - 1).Cells(5).Value) = 1) Then
+                LDGV1.Rows(row - 1).Cells(5).Value = 0
             End If
-            If (IsDBNull(LDGV1.Rows(jN - 1).Cells(6).Value) = True) Or (check_numeric(LDGV1.Rows(jN - 1).Cells(6).Value) = 1) Then
-                LDGV1.Rows(jN - 1).Cells(6).Value = 0
+            If (IsDBNull(LDGV1.Rows(row - 1).Cells(6).Value) = True) Or (check_numeric(LDGV1.Rows(row - 1).Cells(6).Value) = 1) Then
+                LDGV1.Rows(row - 1).Cells(6).Value = 0
             End If
-            If (IsDBNull(LDGV1.Rows(jN - 1).Cells(7).Value) = True) Or (check_numeric(LDGV1.Rows(jN - 1).Cells(7).Value) = 1) Then
-                LDGV1.Rows(jN - 1).Cells(7).Value = 0
+            If (IsDBNull(LDGV1.Rows(row - 1).Cells(7).Value) = True) Or (check_numeric(LDGV1.Rows(row - 1).Cells(7).Value) = 1) Then
+                LDGV1.Rows(row - 1).Cells(7).Value = 0
             End If
-            If (IsDBNull(LDGV1.Rows(jN - 1).Cells(8).Value) = True) Or (check_numeric(LDGV1.Rows(jN - 1).Cells(8).Value) = 1) Then
-                LDGV1.Rows(jN - 1).Cells(8).Value = 0
+            If (IsDBNull(LDGV1.Rows(row - 1).Cells(8).Value) = True) Or (check_numeric(LDGV1.Rows(row - 1).Cells(8).Value) = 1) Then
+                LDGV1.Rows(row - 1).Cells(8).Value = 0
             End If
-            If (IsDBNull(LDGV1.Rows(jN - 1).Cells(9).Value) = True) Or (check_numeric(LDGV1.Rows(jN - 1).Cells(9).Value) = 1) Then
-                LDGV1.Rows(jN - 1).Cells(9).Value = 0
+            If (IsDBNull(LDGV1.Rows(row - 1).Cells(9).Value) = True) Or (check_numeric(LDGV1.Rows(row - 1).Cells(9).Value) = 1) Then
+                LDGV1.Rows(row - 1).Cells(9).Value = 0
             End If
-        Next jN
-        For jN = 1 To NLines.SelectedIndex + 1
-            For N = 2 To 9
+        Next row
+        For row = 1 To NLines.SelectedIndex + 1
+            For col = 2 To 9
                 ' A value becomes 0 if decimal_pt, plus or minus returns more than 1, or if plus
                 ' and minus both return 1.
-                If (decimal_pt(LDGV1.Rows(jN - 1).Cells(N).Value) > 1) Then
-                    LDGV1.Rows(jN - 1).Cells(N).Value = 0
+                If (decimal_pt(LDGV1.Rows(row - 1).Cells(col).Value) > 1) Then
+                    LDGV1.Rows(row - 1).Cells(col).Value = 0
                 End If
-                If (plus(LDGV1.Rows(jN - 1).Cells(N).Value) > 1) Then
-                    LDGV1.Rows(jN - 1).Cells(N).Value = 0
+                If (plus(LDGV1.Rows(row - 1).Cells(col).Value) > 1) Then
+                    LDGV1.Rows(row - 1).Cells(col).Value = 0
                 End If
-                If (minus(LDGV1.Rows(jN - 1).Cells(N).Value) > 1) Then
-                    LDGV1.Rows(jN - 1).Cells(N).Value = 0
+                If (minus(LDGV1.Rows(row - 1).Cells(col).Value) > 1) Then
+                    LDGV1.Rows(row - 1).Cells(col).Value = 0
                 End If
-                If (plus(LDGV1.Rows(jN - 1).Cells(N).Value) = 1 And minus(LDGV1.Rows(jN - 1).Cells(N).Value) = 1) Then
-                    LDGV1.Rows(jN - 1).Cells(N).Value = 0
+                If (plus(LDGV1.Rows(row - 1).Cells(col).Value) = 1 And minus(LDGV1.Rows(row - 1).Cells(col).Value) = 1) Then
+                    LDGV1.Rows(row - 1).Cells(col).Value = 0
                 End If
-            Next N
-        Next jN
+            Next col
+        Next row
         nphw = 0
         nsw = 0
 
@@ -329,7 +328,6 @@ Partial Public Class Main_Form
     End Sub
     Private Sub Hlp1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Hlp1.Click, Hlp.Click
         Dim InfoMsg As String
-        Dim X As Integer
         Dim m1, m2, m3, m4, m5, m6, m7, m8, m9, m10, m11, m12, m13, m14, m15, m16 As String
         m1 = "Rc  :  Resistance of the earth wire in Ohm/km for ith transmission line/feeder"
         m2 = "Rc-eq  :  Resistance of the EQUIVALENT earth wire in Ohm/km for ith transmission line/feeder"
@@ -348,7 +346,7 @@ Partial Public Class Main_Form
         m15 = "Ir  :  3Io fed to the fault by all transmission lines and feeders in Ampere"
         m16 = "Ie  :  Current diverted by earth wires of all transmission lines and feeders in Ampere"
         InfoMsg = m1 + vbCrLf + m2 + vbCrLf + m3 + vbCrLf + m4 + vbCrLf + m5 + vbCrLf + m6 + vbCrLf + m7 + vbCrLf + m8 + vbCrLf + m9 + vbCrLf + m10 + vbCrLf + m11 + vbCrLf + m12 + vbCrLf + m13 + vbCrLf + m14 + vbCrLf + m15 + vbCrLf + m16 + vbCrLf
-        X = MsgBox(InfoMsg, MsgBoxStyle.OkOnly, "Grid Current Calculations" + Chr(92) + "Info")
+        MsgBox(InfoMsg, MsgBoxStyle.OkOnly, "Grid Current Calculations\Info")
     End Sub
     Private Sub Hlp1_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Hlp1.MouseHover
         Hlp1.Cursor = Cursors.Hand
@@ -357,29 +355,28 @@ Partial Public Class Main_Form
     ''' The parameters are Single, so Double arguments are rounded to single precision before
     ''' squaring.
     ''' </summary>
-    Private Function find_magnitude(ByVal a1 As Single, ByVal a2 As Single) As Double
-        Dim mag As Double
-        mag = Math.Sqrt((a1 ^ 2) + (a2 ^ 2))
-        Return mag
+    Private Function find_magnitude(ByVal realPart As Single, ByVal imagPart As Single) As Double
+        Return Math.Sqrt((realPart ^ 2) + (imagPart ^ 2))
     End Function
-    Private Function find_phase_angle(ByVal a1 As Double, ByVal a2 As Double) As Double
+    Private Function find_phase_angle(ByVal realPart As Double, ByVal imagPart As Double) As Double
         Dim ang As Double
-        ' x = 0 is handled separately to avoid dividing by zero in Atan. The result is in degrees.
-        If (a1 = 0) Then
-            If (a2 = 0) Then
+        ' realPart = 0 is handled separately to avoid dividing by zero in Atan. The result is in
+        ' degrees.
+        If (realPart = 0) Then
+            If (imagPart = 0) Then
                 ang = 0
             Else
-                If (a2 < 0) Then
+                If (imagPart < 0) Then
                     ang = -90
                 Else
                     ang = 90
                 End If
             End If
         Else
-            ang = Math.Atan(a2 / a1) * (180 / Math.PI)
-            ' Atan returns -90..90. Adding 180 for negative x gives a result in -90..270, e.g.
-            ' (-1, -1) gives 45 + 180 = 225 and (-1, 1) gives -45 + 180 = 135.
-            If (a1 < 0) Then
+            ang = Math.Atan(imagPart / realPart) * (180 / Math.PI)
+            ' Atan returns -90..90. Adding 180 for a negative realPart gives a result in -90..270,
+            ' e.g. (-1, -1) gives 45 + 180 = 225 and (-1, 1) gives -45 + 180 = 135.
+            If (realPart < 0) Then
                 ang = ang + 180
             End If
         End If

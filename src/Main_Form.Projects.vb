@@ -144,9 +144,9 @@ Partial Public Class Main_Form
                 ' Update sends every pending change in the IGDATA table to the database, not just
                 ' this row.
                 Me.IGDATATableAdapter.Update(Me.Grid_Current_DataDataSet.IGDATA)
-                ' gg keeps the message of the last line processed. If NOL is 0, the message box
-                ' shows whatever gg held before.
-                gg = "New Record Saved"
+                ' confirmation keeps the message of the last line processed. If NOL is 0, the
+                ' message box shows whatever confirmation held before.
+                confirmation = "New Record Saved"
             End If
             If Not (GCRow Is Nothing) Then
                 GCRow.Pid_print = Prid.Text
@@ -238,31 +238,30 @@ Partial Public Class Main_Form
                     GCRow.Iei = LDGV1.Rows(no - 1).Cells(26).Value
                 End If
                 Me.IGDATATableAdapter.Update(Me.Grid_Current_DataDataSet.IGDATA)
-                gg = "Current Record Record Updated"
+                confirmation = "Current Record Record Updated"
             End If
         Next
-        ok = MsgBox(gg, MsgBoxStyle.OkOnly, "Grid Current Calculations\Confirmation")
+        ok = MsgBox(confirmation, MsgBoxStyle.OkOnly, "Grid Current Calculations\Confirmation")
     End Sub
     ''' <summary>
     ''' This fills the ID list from the first column of every row in BindingSource2. The list is
     ''' pink while it holds saved IDs.
     ''' </summary>
     Private Sub Open_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Open_Button.Click
-        Dim RowIndex, ccc As Integer
+        Dim RowIndex As Integer
         Dim Grid_Current_DataDataSetRow As DataRowView
         clear_data()
         Prid.Items.Clear()
         Prid.BackColor = Color.White
         Prid.Focus()
-        ccc = BindingSource2.Count
-        If ccc = 0 Then
+        If BindingSource2.Count = 0 Then
             ok = MsgBox("File is Empty", MsgBoxStyle.OkOnly, "Grid Current Calculator\Error")
         Else
             Prid.Items.Clear()
             ' The loop reads Current and then moves on, so it must start at the first row to list
             ' each row exactly once.
             BindingSource2.MoveFirst()
-            For RowIndex = 1 To ccc
+            For RowIndex = 1 To BindingSource2.Count
                 Grid_Current_DataDataSetRow = BindingSource2.Current
                 Prid.Items.Add(Grid_Current_DataDataSetRow.Item(0))
                 BindingSource2.MoveNext()
@@ -280,18 +279,18 @@ Partial Public Class Main_Form
         Dim main_record As Grid_Current_DataDataSet.IGDATA_MainRow
         Dim record As Grid_Current_DataDataSet.IGDATARow
         Dim EnteredID As String
-        Dim dp As Integer
+        Dim line_count As Integer
         Dim no As Integer
 
         main_record = Grid_Current_DataDataSet.IGDATA_Main.FindByPid(Prid.Text)
         ' FindByPid returns Nothing for an ID not in IGDATA_Main, and reading .Lines then fails.
         ' The selected ID must therefore exist, along with line rows numbered 1 to Lines.
-        dp = Val(main_record.Lines)
+        line_count = Val(main_record.Lines)
         recs = Val(main_record.Npelines)
         Methods.SelectedIndex = Val(main_record.Method)
 
         If Methods.SelectedIndex = 0 Then
-            For no = 1 To dp
+            For no = 1 To line_count
                 EnteredID = Prid.Text & "-" & Trim(Str(no))
                 record = Grid_Current_DataDataSet.IGDATA.FindByPid(EnteredID)
 
@@ -313,10 +312,10 @@ Partial Public Class Main_Form
         End If
 
         If Methods.SelectedIndex = 1 Then
-            ' qq must be reset before the loop so that the first line's conductors start at LDGV2
-            ' row 0.
-            qq = 0
-            For no = 1 To dp
+            ' wire_row must be reset before the loop so that the first line's conductors start at
+            ' LDGV2 row 0.
+            wire_row = 0
+            For no = 1 To line_count
                 EnteredID = Prid.Text & "-" & Trim(Str(no))
                 record = Grid_Current_DataDataSet.IGDATA.FindByPid(EnteredID)
                 DL.Text = record.Dod
@@ -372,47 +371,44 @@ Partial Public Class Main_Form
             results_2()
         End If
     End Sub
-    ''' <summary>
-    ''' A and B here are string parameters that hide the form fields A(,) and B() inside this
-    ''' method.
-    ''' </summary>
-    Private Sub fill_phase_earth(ByVal LNO As Integer, ByVal A As String, ByVal B As String, ByVal NP As Integer, ByVal NE As Integer)
+    Private Sub fill_phase_earth(ByVal LNO As Integer, ByVal PhaseXZ As String, ByVal EarthXZ As String, ByVal NP As Integer, ByVal NE As Integer)
         Dim no As Integer
         Dim ss(), ee() As String
         Dim k As Integer
-        ' A holds two comma-separated values per phase conductor, read in pairs. With A =
-        ' "1,2,3,4" and NP = 2, conductor 1 gets 1 and 2 and conductor 2 gets 3 and 4. A needs at
-        ' least 2*NP entries and B at least 2*NE, or ss(k) / ee(k) goes out of range.
-        ss = A.Split(New Char() {","c})
-        ee = B.Split(New Char() {","c})
+        ' PhaseXZ holds two comma-separated values per phase conductor, read in pairs. With
+        ' PhaseXZ = "1,2,3,4" and NP = 2, conductor 1 gets 1 and 2 and conductor 2 gets 3 and 4.
+        ' PhaseXZ needs at least 2*NP entries and EarthXZ at least 2*NE, or ss(k) / ee(k) goes
+        ' out of range.
+        ss = PhaseXZ.Split(New Char() {","c})
+        ee = EarthXZ.Split(New Char() {","c})
         k = 0
         For no = 1 To NP
-            ' Rows are written at qq, which persists across calls, so each line's conductors
-            ' follow the previous line's. LDGV2 must already have at least qq + NP + NE rows.
-            LDGV2.Rows(qq).Cells(0).Value = LNO
-            LDGV2.Rows(qq).Cells(1).Value = "Phase Conductor-" & Trim(Str(no))      'point number
-            LDGV2.Rows(qq).Cells(2).Value = ss(k)
+            ' Rows are written at wire_row, which persists across calls, so each line's
+            ' conductors follow the previous line's. LDGV2 must already have at least wire_row +
+            ' NP + NE rows.
+            LDGV2.Rows(wire_row).Cells(0).Value = LNO
+            LDGV2.Rows(wire_row).Cells(1).Value = "Phase Conductor-" & Trim(Str(no))      'point number
+            LDGV2.Rows(wire_row).Cells(2).Value = ss(k)
             k = k + 1
 
-            LDGV2.Rows(qq).Cells(3).Value = ss(k)
+            LDGV2.Rows(wire_row).Cells(3).Value = ss(k)
             k = k + 1
-            qq = qq + 1
+            wire_row = wire_row + 1
         Next
         k = 0
         For no = 1 To NE
-            LDGV2.Rows(qq).Cells(0).Value = LNO
-            LDGV2.Rows(qq).Cells(1).Value = "Earth Wire-" & Trim(Str(no))      'point number
-            LDGV2.Rows(qq).Cells(2).Value = ee(k)
+            LDGV2.Rows(wire_row).Cells(0).Value = LNO
+            LDGV2.Rows(wire_row).Cells(1).Value = "Earth Wire-" & Trim(Str(no))      'point number
+            LDGV2.Rows(wire_row).Cells(2).Value = ee(k)
             k = k + 1
-            LDGV2.Rows(qq).Cells(3).Value = ee(k)
+            LDGV2.Rows(wire_row).Cells(3).Value = ee(k)
             k = k + 1
-            qq = qq + 1
+            wire_row = wire_row + 1
         Next
     End Sub
 
     Private Sub Delete_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Delete_Button.Click
-        Dim abc As Integer = Me.BindingSource2.Count
-        If abc = 0 Then
+        If Me.BindingSource2.Count = 0 Then
             ok = MsgBox("File is Empty", MsgBoxStyle.OkOnly, "Grid Current Calculator\Error")
             Prid.BackColor = Color.White
             Prid.Focus()
@@ -446,10 +442,10 @@ Partial Public Class Main_Form
         Dim GCRowMain As Grid_Current_DataDataSet.IGDATA_MainRow
         Dim EnteredID As String
         Dim no As Integer
-        Dim dp As Integer = NOL
+        Dim line_count As Integer = NOL
         GCRowMain = Me.Grid_Current_DataDataSet.IGDATA_Main.FindByPid(Prid.Text)
         If Not GCRowMain Is Nothing Then
-            dp = Val(GCRowMain.Lines)
+            line_count = Val(GCRowMain.Lines)
             ' Delete only marks the row. The following Update is what removes it from the
             ' database.
             GCRowMain.Delete()
@@ -458,18 +454,18 @@ Partial Public Class Main_Form
 
         ' Line rows are looked up with the line count saved in the project's main row, whatever
         ' the form's count is now.
-        For no = 1 To dp
+        For no = 1 To line_count
             EnteredID = Prid.Text & "-" & Trim(Str(no))
             record = Grid_Current_DataDataSet.IGDATA.FindByPid(EnteredID)
             If Not record Is Nothing Then
                 record.Delete()
                 Me.IGDATATableAdapter.Update(Me.Grid_Current_DataDataSet.IGDATA)
-                ' gg is set only when a line row is found. Otherwise the previous message is
-                ' shown.
-                gg = "Current Record Record Deleted"
+                ' confirmation is set only when a line row is found. Otherwise the previous
+                ' message is shown.
+                confirmation = "Current Record Record Deleted"
             End If
         Next
-        ok = MsgBox(gg, MsgBoxStyle.OkOnly, "Grid Current Calculations\Confirmation")
+        ok = MsgBox(confirmation, MsgBoxStyle.OkOnly, "Grid Current Calculations\Confirmation")
     End Sub
 
 End Class

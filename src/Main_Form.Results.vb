@@ -13,7 +13,7 @@ Partial Public Class Main_Form
         Try
 
             If (NLines.SelectedIndex < 0) Then
-                ok = MsgBox("Number of transmission lines and feeders cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
+                ok = MsgBox("Number of transmission lines and feeders cannot be null. Error in the entry.", vbOKOnly, "Grid Current Calculations\Error")
                 chk = 1 : GCTBC.SelectTab(1) : Exit Sub
             End If
             ' NOL is set here so that the results use the same count that was just validated.
@@ -22,31 +22,31 @@ Partial Public Class Main_Form
                 ' Cell 1 is free text. Cells 2 to 9 must be non-empty, and check_numeric must not
                 ' return 1 for them.
                 If (Convert.ToString(LDGV1.Rows(i - 1).Cells(1).Value) = "") Then
-                    ok = MsgBox("Line Description cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
+                    ok = MsgBox("Line Description cannot be null. Error in the entry.", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                 ElseIf (Convert.ToString(LDGV1.Rows(i - 1).Cells(2).Value) = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(2).Value) = 1) Then
-                    ok = MsgBox("No. of phase conductors cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
+                    ok = MsgBox("No. of phase conductors cannot be null. Error in the entry.", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                 ElseIf (Convert.ToString(LDGV1.Rows(i - 1).Cells(3).Value) = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(3).Value) = 1) Then
-                    ok = MsgBox("No. of earth wires cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
+                    ok = MsgBox("No. of earth wires cannot be null. Error in the entry.", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                 ElseIf (Convert.ToString(LDGV1.Rows(i - 1).Cells(4).Value) = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(4).Value) = 1) Then
-                    ok = MsgBox("Rc - Resistance of the earth wire cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
+                    ok = MsgBox("Rc - Resistance of the earth wire cannot be null. Error in the entry.", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                 ElseIf (Convert.ToString(LDGV1.Rows(i - 1).Cells(5).Value) = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(5).Value) = 1) Then
-                    ok = MsgBox("GMR - Gemetric Mean Radius of the earth wire cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
+                    ok = MsgBox("GMR - Gemetric Mean Radius of the earth wire cannot be null. Error in the entry.", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                 ElseIf (Convert.ToString(LDGV1.Rows(i - 1).Cells(6).Value) = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(6).Value) = 1) Then
-                    ok = MsgBox("Ls - Average span length of the line cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
+                    ok = MsgBox("Ls - Average span length of the line cannot be null. Error in the entry.", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                 ElseIf (Convert.ToString(LDGV1.Rows(i - 1).Cells(7).Value) = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(7).Value) = 1) Then
-                    ok = MsgBox("Rt - Average tower footing resistance cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
+                    ok = MsgBox("Rt - Average tower footing resistance cannot be null. Error in the entry.", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                 ElseIf (Convert.ToString(LDGV1.Rows(i - 1).Cells(8).Value) = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(8).Value) = 1) Then
-                    ok = MsgBox("Ir - Real Part Value cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
+                    ok = MsgBox("Ir - Real Part Value cannot be null. Error in the entry.", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                 ElseIf (Convert.ToString(LDGV1.Rows(i - 1).Cells(9).Value) = "" Or check_numeric(LDGV1.Rows(i - 1).Cells(9).Value) = 1) Then
-                    ok = MsgBox("Ir - Imaginary Part Value cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
+                    ok = MsgBox("Ir - Imaginary Part Value cannot be null. Error in the entry.", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                 End If
             Next
@@ -56,16 +56,16 @@ Partial Public Class Main_Form
             For i = 1 To NLines.SelectedIndex + 1
                 For j = 2 To 9
                     If decimal_pt(LDGV1.Rows(i - 1).Cells(j).Value) > 1 Then
-                        ok = MsgBox("Decimal point cannot be more than ONE", 0, "Grid Current Calculations\Error")
+                        ok = MsgBox("Decimal point cannot be more than ONE", vbOKOnly, "Grid Current Calculations\Error")
                         chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                     ElseIf plus(LDGV1.Rows(i - 1).Cells(j).Value) > 1 Then
-                        ok = MsgBox("Plus symbol cannot be more than ONE", 0, "Grid Current Calculations\Error")
+                        ok = MsgBox("Plus symbol cannot be more than ONE", vbOKOnly, "Grid Current Calculations\Error")
                         chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                     ElseIf minus(LDGV1.Rows(i - 1).Cells(j).Value) > 1 Then
-                        ok = MsgBox("Minus symbol cannot be more than ONE", 0, "Grid Current Calculations\Error")
+                        ok = MsgBox("Minus symbol cannot be more than ONE", vbOKOnly, "Grid Current Calculations\Error")
                         chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                     ElseIf ((plus(LDGV1.Rows(i - 1).Cells(j).Value) = 1) And (minus(LDGV1.Rows(i - 1).Cells(j).Value) = 1)) Then
-                        ok = MsgBox("Both Plus and Minus symbols cannot be used together", 0, "Grid Current Calculations\Error")
+                        ok = MsgBox("Both Plus and Minus symbols cannot be used together", vbOKOnly, "Grid Current Calculations\Error")
                         chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                     End If
                 Next
@@ -75,44 +75,44 @@ Partial Public Class Main_Form
                 ' These cells are tested with IsDBNull rather than against an empty string. Only
                 ' the first NOLPE rows of LDGV2 are checked.
                 If (IsDBNull(LDGV2.Rows(i - 1).Cells(2).Value) = True Or check_numeric(LDGV2.Rows(i - 1).Cells(2).Value) = 1) Then
-                    ok = MsgBox("X Co-ordinate cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
+                    ok = MsgBox("X Co-ordinate cannot be null. Error in the entry.", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                 ElseIf (IsDBNull(LDGV2.Rows(i - 1).Cells(3).Value) = True Or check_numeric(LDGV2.Rows(i - 1).Cells(3).Value) = 1) Then
-                    ok = MsgBox("Z Co-ordinate cannot be null. Error in the entry.", 0, "Grid Current Calculations\Error")
+                    ok = MsgBox("Z Co-ordinate cannot be null. Error in the entry.", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                 End If
             Next
 
             For i = 1 To NOLPE
                 If decimal_pt(LDGV2.Rows(i - 1).Cells(2).Value) > 1 Then
-                    ok = MsgBox("Decimal point cannot be more than ONE", 0, "Grid Current Calculations\Error")
+                    ok = MsgBox("Decimal point cannot be more than ONE", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                 ElseIf plus(LDGV2.Rows(i - 1).Cells(2).Value) > 1 Then
-                    ok = MsgBox("Plus symbol cannot be more than ONE", 0, "Grid Current Calculations\Error")
+                    ok = MsgBox("Plus symbol cannot be more than ONE", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                 ElseIf minus(LDGV2.Rows(i - 1).Cells(2).Value) > 1 Then
-                    ok = MsgBox("Minus symbol cannot be more than ONE", 0, "Grid Current Calculations\Error")
+                    ok = MsgBox("Minus symbol cannot be more than ONE", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                 ElseIf ((plus(LDGV2.Rows(i - 1).Cells(2).Value) = 1) And (minus(LDGV2.Rows(i - 1).Cells(2).Value) = 1)) Then
-                    ok = MsgBox("Both Plus and Minus symbols cannot be used together", 0, "Grid Current Calculations\Error")
+                    ok = MsgBox("Both Plus and Minus symbols cannot be used together", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                 ElseIf decimal_pt(LDGV2.Rows(i - 1).Cells(3).Value) > 1 Then
-                    ok = MsgBox("Decimal point cannot be more than ONE", 0, "Grid Current Calculations\Error")
+                    ok = MsgBox("Decimal point cannot be more than ONE", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                 ElseIf plus(LDGV2.Rows(i - 1).Cells(3).Value) > 1 Then
-                    ok = MsgBox("Plus symbol cannot be more than ONE", 0, "Grid Current Calculations\Error")
+                    ok = MsgBox("Plus symbol cannot be more than ONE", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                 ElseIf minus(LDGV2.Rows(i - 1).Cells(3).Value) > 1 Then
-                    ok = MsgBox("Minus symbol cannot be more than ONE", 0, "Grid Current Calculations\Error")
+                    ok = MsgBox("Minus symbol cannot be more than ONE", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                 ElseIf ((plus(LDGV2.Rows(i - 1).Cells(3).Value) = 1) And (minus(LDGV2.Rows(i - 1).Cells(3).Value) = 1)) Then
-                    ok = MsgBox("Both Plus and Minus symbols cannot be used together", 0, "Grid Current Calculations\Error")
+                    ok = MsgBox("Both Plus and Minus symbols cannot be used together", vbOKOnly, "Grid Current Calculations\Error")
                     chk = 1 : GCTBC.SelectTab(1) : Exit Sub
                 End If
             Next
 
         Catch ex As Exception
-            ok = MsgBox(ex.Message, 0, "Grid Current Calculations\Error")
+            ok = MsgBox(ex.Message, vbOKOnly, "Grid Current Calculations\Error")
             chk = 1 : GCTBC.SelectTab(1)
         End Try
     End Sub
@@ -291,13 +291,12 @@ Partial Public Class Main_Form
     Private Sub Print_Button_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Print_Button_1.Click
 
         ' The report database is expected beside the executable.
-        s = Application.StartupPath & "\Grid_Current_Data.mdb"
+        database_path = Application.StartupPath & "\Grid_Current_Data.mdb"
         ' A count of zero means no records are stored, so there is nothing to print.
-        Dim leth As Integer = BindingSource2.Count
-        If leth = 0 Then
-            ok = MsgBox("File is Empty", 0, "Grid Current Calculator\Error")
+        If BindingSource2.Count = 0 Then
+            ok = MsgBox("File is Empty", vbOKOnly, "Grid Current Calculator\Error")
         ElseIf (Prid.Text = "") Then
-            ok = MsgBox("Empty Record can not be printed", 0, "Grid Current Calculator\Error")
+            ok = MsgBox("Empty Record can not be printed", vbOKOnly, "Grid Current Calculator\Error")
             Prid.BackColor = Color.White
             Prid.Focus()
         Else
@@ -306,23 +305,23 @@ Partial Public Class Main_Form
             Dim report As SUMMARY_1 = New SUMMARY_1
             Dim report_2 As SUMMARY_2 = New SUMMARY_2
             If Methods.SelectedIndex = 0 Then
-                report.DataSourceConnections.Item(0).SetConnection(",", s, False)
+                report.DataSourceConnections.Item(0).SetConnection(",", database_path, False)
                 ' Every report table is pointed at the same .mdb file as the connection.
                 For Each crTable In report.Database.Tables
-                    crTable.Location = s
+                    crTable.Location = database_path
                 Next
-                Dim page1 As String = ""
+                Dim formula As String = ""
                 For i = 1 To NOL
                     ' Builds one equality term per line. The record id is the Prid text, a dash
                     ' and the line number. Quotes are doubled to keep the text a valid report
                     ' string literal, and Trim drops the leading space Str puts before a positive
                     ' number. For Prid "A" and NOL 2 this gives {igdata.pid} ='A-1'or{igdata.pid}
                     ' ='A-2'or.
-                    page1 += "{igdata.pid} ='" & Replace(Prid.Text, "'", "''") & "-" & Trim(Str(i)) & "'or"
+                    formula += "{igdata.pid} ='" & Replace(Prid.Text, "'", "''") & "-" & Trim(Str(i)) & "'or"
                 Next
                 ' Drops the trailing "or". NOL must be at least 1 here, because an empty string
                 ' would give Mid a negative length, which raises an exception.
-                myQuery = Microsoft.VisualBasic.Mid(page1, 1, Len(page1) - 2)
+                myQuery = Microsoft.VisualBasic.Mid(formula, 1, Len(formula) - 2)
                 Print_Form.CrystalReportViewer1.RefreshReport()
                 Print_Form.CrystalReportViewer1.SelectionFormula = myQuery
                 Print_Form.CrystalReportViewer1.ReportSource = report
@@ -331,15 +330,15 @@ Partial Public Class Main_Form
             End If
 
             If Methods.SelectedIndex = 1 Then
-                report_2.DataSourceConnections.Item(0).SetConnection(",", s, False)
+                report_2.DataSourceConnections.Item(0).SetConnection(",", database_path, False)
                 For Each crTable In report_2.Database.Tables
-                    crTable.Location = s
+                    crTable.Location = database_path
                 Next
-                Dim page1 As String = ""
+                Dim formula As String = ""
                 For i = 1 To NOL
-                    page1 += "{igdata.pid} ='" & Replace(Prid.Text, "'", "''") & "-" & Trim(Str(i)) & "'or"
+                    formula += "{igdata.pid} ='" & Replace(Prid.Text, "'", "''") & "-" & Trim(Str(i)) & "'or"
                 Next
-                myQuery = Microsoft.VisualBasic.Mid(page1, 1, Len(page1) - 2)
+                myQuery = Microsoft.VisualBasic.Mid(formula, 1, Len(formula) - 2)
                 Print_Form.CrystalReportViewer1.RefreshReport()
                 Print_Form.CrystalReportViewer1.SelectionFormula = myQuery
                 Print_Form.CrystalReportViewer1.ReportSource = report_2

@@ -162,10 +162,10 @@ Partial Public Class Main_Form
     Friend WithEvents Column31 As System.Windows.Forms.DataGridViewTextBoxColumn
 
     'Variable initialisation /allocatation
-    Dim recs As Integer    'stores # rows of Induction Grid (DGV) 
-    Dim qq As Integer      'stores selected row# within a loop
+    Dim recs As Integer    'stores # rows of the conductor grid (LDGV2) of a loaded project
+    Dim wire_row As Integer      'next row of the conductor grid (LDGV2) that a loaded project fills
     '------------Form stored variables----
-    Dim gg As String
+    Dim confirmation As String
     ''' <summary>
     ''' Dim at class level makes these Private fields that live as long as the form. Numbers start
     ''' at zero and strings at Nothing. Values keep whatever the last calculation left in them, so a
@@ -244,8 +244,8 @@ Partial Public Class Main_Form
     Dim spanl As Double
     Dim Irp As Double
     Dim Iip As Double
-    Dim s As String   'used in several places as a commentary/echo
-    Dim myQuery As String   ' used in framing SQL queries
+    Dim database_path As String   'the database that the reports read
+    Dim myQuery As String   ' the report selection formula
     ''' <summary>
     ''' This field initializer runs while the form is being constructed, before InitializeComponent.
     ''' It creates a dataset of its own, separate from Grid_Current_DataDataSet.
