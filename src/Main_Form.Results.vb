@@ -321,7 +321,7 @@ Partial Public Class Main_Form
                 Next
                 ' Drops the trailing "or". NOL must be at least 1 here, because an empty string
                 ' would give Mid a negative length, which raises an exception.
-                myQuery = Microsoft.VisualBasic.Mid(formula, 1, Len(formula) - 2)
+                myQuery = Mid(formula, 1, Len(formula) - 2)
                 Print_Form.CrystalReportViewer1.RefreshReport()
                 Print_Form.CrystalReportViewer1.SelectionFormula = myQuery
                 Print_Form.CrystalReportViewer1.ReportSource = report
@@ -338,7 +338,7 @@ Partial Public Class Main_Form
                 For i = 1 To NOL
                     formula += "{igdata.pid} ='" & Replace(Prid.Text, "'", "''") & "-" & Trim(Str(i)) & "'or"
                 Next
-                myQuery = Microsoft.VisualBasic.Mid(formula, 1, Len(formula) - 2)
+                myQuery = Mid(formula, 1, Len(formula) - 2)
                 Print_Form.CrystalReportViewer1.RefreshReport()
                 Print_Form.CrystalReportViewer1.SelectionFormula = myQuery
                 Print_Form.CrystalReportViewer1.ReportSource = report_2
